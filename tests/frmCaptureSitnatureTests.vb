@@ -106,12 +106,12 @@ Public Class frmCaptureSitnatureTests
 
     ''' <summary>Drags the left button through the points, as the mouse would.</summary>
     Private Shared Sub Draw(form As Form, ParamArray points As Point())
-        Dim canvas = frmCaptureSitnatureTests.Canvas(form)
-        Raise(canvas, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, points(0).X, points(0).Y, 0))
+        Dim inkCanvas = Canvas(form)
+        Raise(inkCanvas, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, points(0).X, points(0).Y, 0))
         For Each point In points.Skip(1)
-            Raise(canvas, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, point.X, point.Y, 0))
+            Raise(inkCanvas, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, point.X, point.Y, 0))
         Next
-        Raise(canvas, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, points.Last.X, points.Last.Y, 0))
+        Raise(inkCanvas, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, points.Last.X, points.Last.Y, 0))
     End Sub
 
     Private Shared Sub Press(form As Form, name As String)
